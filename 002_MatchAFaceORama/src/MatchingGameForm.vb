@@ -81,10 +81,12 @@ Public Class MatchingGameForm
     Private Sub revealPicturesButton_Click(sender As Object, e As EventArgs) Handles revealPicturesButton.Click
         ' If user clicks this, 
         revealPicturesButton.Enabled = False ' disable this button
+        hidePicturesAgainTimer.Stop() ' a wrong pair still up stays revealed
 
         'flip all pictures' 
         For i As Integer = 0 To pictureBox.Count - 1
             pictureBox(i).Image = imageResource(indexOfPicInPictureBox(i)) 'pick the pictures in random order
+            pictureBox(i).Enabled = True
         Next
 
         startNewGameButton.Enabled = True
@@ -154,7 +156,7 @@ Public Class MatchingGameForm
         ' Calculate the offset of the layout panel
         ' Add in an offset for the margin of the cell
         layoutPanelOffset.X = matchingGridTableLayoutPanel.Margin.Left
-        layoutPanelOffset.Y = matchingGridTableLayoutPanel.Margin.Right
+        layoutPanelOffset.Y = matchingGridTableLayoutPanel.Margin.Top
 
 
     End Sub
@@ -238,8 +240,8 @@ Public Class MatchingGameForm
                     'Disable all pictures
                     For i As Integer = 0 To pictureBox.Count - 1
                         ' Cells stay disabled while the pair is judged so no third pick can
-                        ' arrive. On a wrong guess only the timer tick enables them again, and it
-                        ' needs both click indices still set.
+                        ' arrive. On a wrong guess only the timer tick or "I quit" enables them
+                        ' again; the tick needs both click indices still set.
                         pictureBox(i).Enabled = False
                     Next
 
@@ -301,21 +303,20 @@ Public Class MatchingGameForm
             wrongGuessesLabel.Text = wrongGuesses
             totalPointsLabel.Text = points
 
+            If numMatches = MATCHES_NEEDED_TO_WIN Then
+                'tell the user, asks to start a new game or exit
+                MessageBox.Show("You have finally solved the puzzle. Your score is " & points & ".", "Game Over!")
+
+                ' Reset the difficulty level button 
+                revealPicturesButton.Enabled = False
+                startNewGameButton.Enabled = True
+                easyRadioButton.Enabled = True
+                mediumRadioButton.Enabled = True
+                difficultRadioButton.Enabled = True
+
+
+            End If
         End If ' end of the If statement that states if the picture is matched 
-
-        If numMatches = MATCHES_NEEDED_TO_WIN Then
-            'tell the user, asks to start a new game or exit
-            MessageBox.Show("You have finally solved the puzzle. Your score is " & points & ".", "Game Over!")
-
-            ' Reset the difficulty level button 
-            revealPicturesButton.Enabled = False
-            startNewGameButton.Enabled = True
-            easyRadioButton.Enabled = True
-            mediumRadioButton.Enabled = True
-            difficultRadioButton.Enabled = True
-
-
-        End If
 
     End Sub
 

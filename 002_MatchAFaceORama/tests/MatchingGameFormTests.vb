@@ -190,6 +190,30 @@ Public Class MatchingGameFormTests
 #Region "The rules the jobs rest on"
 
     <Fact>
+    Public Sub QuittingWhileAWrongPairIsUpEndsItsHideDelay()
+        form.difficultRadioButton.Checked = True
+        Dim faces = Field(Of List(Of Bitmap))("imageResource")
+        For Each startAgainAtOnce In {True, False}
+            form.startNewGameButton.PerformClick()
+            Dim pairs = Me.Pairs()
+            ClickCell(pairs(0)(0))
+            ClickCell(pairs(1)(0))
+
+            form.revealPicturesButton.PerformClick()
+            If startAgainAtOnce Then form.startNewGameButton.PerformClick()
+            Dim shown = Cells.Select(Function(cell) cell.Image).ToList()
+            Dim waitPastDelay = DateTime.Now.AddSeconds(1.5)
+            While DateTime.Now < waitPastDelay
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+
+            Assert.Equal(shown, Cells.Select(Function(cell) cell.Image))
+            Assert.All(Cells, Sub(cell) Assert.True(cell.Enabled))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub NewGameHoldsOneBonusAndFourPairsOfFacePictures()
         Dim keys = Field(Of List(Of String))("imageResourceKey")
         For game = 1 To 20
