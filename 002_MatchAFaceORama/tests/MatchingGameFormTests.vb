@@ -192,7 +192,6 @@ Public Class MatchingGameFormTests
     <Fact>
     Public Sub QuittingWhileAWrongPairIsUpEndsItsHideDelay()
         form.difficultRadioButton.Checked = True
-        Dim faces = Field(Of List(Of Bitmap))("imageResource")
         For Each startAgainAtOnce In {True, False}
             form.startNewGameButton.PerformClick()
             Dim pairs = Me.Pairs()
