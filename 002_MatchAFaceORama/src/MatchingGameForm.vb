@@ -34,7 +34,7 @@ Public Class MatchingGameForm
 
     'arrays
     Private pictureAlreadyMatched(0 To 8) As Boolean 'for each picture, keeps track of whether it is already matched or not
-    Private randomPicIndices(0 To 5 - 1) As Integer ' index of 5 randomly chosen pictures
+    Private randomPicIndices(0 To MATCHES_NEEDED_TO_WIN - 1) As Integer ' index of 5 randomly chosen pictures
     ''' <summary>
     ''' Values are indices into imageResource, or EMPTY before assignment.
     ''' </summary>
@@ -177,8 +177,8 @@ Public Class MatchingGameForm
         Next
 
         ' Mark the firstClickIndex and secondClickIndex as empty
-        firstClickIndex = -1
-        secondClickIndex = -1
+        firstClickIndex = NOT_CLICKED_YET
+        secondClickIndex = NOT_CLICKED_YET
 
 
         'Stop the timer
@@ -207,9 +207,9 @@ Public Class MatchingGameForm
             'make the popup at the pictures's location, slightly adjusted
             popup.Location = pictureBox(myIndex).Location + Location + borderTitleBarAdjustment + layoutPanelOffset
 
-            ' -1 means no first pick is waiting; it is reset after every judged pair, in the timer
+            ' NOT_CLICKED_YET means no first pick is waiting; it is reset after every judged pair, in the timer
             ' tick and at game start.
-            If firstClickIndex = -1 Then ' If this is the first pick 
+            If firstClickIndex = NOT_CLICKED_YET Then ' If this is the first pick 
 
 
                 ' The bonus cell matches on its own only as a first pick. Picked second, its
@@ -265,8 +265,8 @@ Public Class MatchingGameForm
 
 
                         'set the first and second click index back to not done, so the user can go back to the first pick state so the user can guess again
-                        firstClickIndex = -1
-                        secondClickIndex = -1
+                        firstClickIndex = NOT_CLICKED_YET
+                        secondClickIndex = NOT_CLICKED_YET
 
                         'now allow further clicks
                         For i As Integer = 0 To pictureBox.Count - 1
@@ -370,8 +370,8 @@ Public Class MatchingGameForm
         Loop While picIndex <= MATCHES_NEEDED_TO_WIN - 1
 
         ' Mark the firstClickIndex and secondClickIndex as empty
-        firstClickIndex = -1
-        secondClickIndex = -1
+        firstClickIndex = NOT_CLICKED_YET
+        secondClickIndex = NOT_CLICKED_YET
 
         ' Mark the counters to zero and initialize the labels as well
         numMatches = 0
